@@ -1,0 +1,548 @@
+Imports System.Windows.Forms
+Imports Microsoft.Win32
+Imports System.Management
+Partial Public Class Main
+    Inherits System.Windows.Forms.Form
+
+#Region "Variable declaration"
+#End Region
+
+#Region "Controls"
+#End Region
+
+#Region "Sliders"
+
+    Private Sub DeviceLockSlider_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeviceLockSlider.Click
+        'See if password protected
+        If isPwdEnabled = True Then
+            Lightbox.Show()
+            Dim passwordPrompt As New AskPassword
+            passwordPrompt.ShowDialog()
+            If Not passwordPrompt.DialogResult = Windows.Forms.DialogResult.OK Then
+                Return
+            End If
+        End If
+
+        'Disable all other storagies device 
+        If DeviceLockSlider.Tag Is "On" Then
+            USB_enableAllStorageDevices()
+            DeviceLockSlider.Image = My.Resources.slidersmalloff
+            DeviceLockStatus.Image = My.Resources.atticon
+            LockUSBBox.Image = My.Resources.sliderbigoff
+            DeviceLockSlider.Tag = "Off"
+            DeviceLockStatus.Tag = "Off"
+            LockUSBBox.Tag = "Off"
+            If WriteProtectSlider.Tag Is "On" Then
+                WriteProtectSlider.Image = My.Resources.slidersmallon
+                checkd = True
+            Else
+                WriteProtectSlider.Image = My.Resources.slidersmalloff
+                checkd = True
+            End If
+            If AutorunSlider.Tag Is "On" Then
+                AutorunSlider.Image = My.Resources.slidersmallon
+                checkd = True
+            Else
+                AutorunSlider.Image = My.Resources.slidersmalloff
+                checkd = True
+            End If
+            If OneClickBox.Tag Is "On" Then
+                OneClickBox.Image = My.Resources.sliderbigon
+                clickd = True
+            Else
+                OneClickBox.Image = My.Resources.sliderbigoff
+                checkd = True
+            End If
+            StatusBottomColorProgress("USB Device Lock has been successfully disabled.")
+        Else
+            USB_disableAllStorageDevices()
+            DeviceLockSlider.Image = My.Resources.slidersmallon
+            DeviceLockStatus.Image = My.Resources.tickicon
+            LockUSBBox.Image = My.Resources.sliderbigon
+            DeviceLockSlider.Tag = "On"
+            DeviceLockStatus.Tag = "On"
+            LockUSBBox.Tag = "On"
+
+            If WriteProtectSlider.Tag Is "On" Then
+                WriteProtectSlider.Image = My.Resources.slidersmallond
+                checkd = False
+            Else
+                WriteProtectSlider.Image = My.Resources.slidersmalloffd
+                checkd = False
+            End If
+            If AutorunSlider.Tag Is "On" Then
+                AutorunSlider.Image = My.Resources.slidersmallond
+                checkd = False
+            Else
+                AutorunSlider.Image = My.Resources.slidersmalloffd
+                checkd = False
+            End If
+            If OneClickBox.Tag Is "On" Then
+                OneClickBox.Image = My.Resources.sliderbigond
+                clickd = False
+            Else
+                OneClickBox.Image = My.Resources.sliderbigoffd
+                clickd = False
+            End If
+            StatusBottomColorSuccess("USB Device Lock has been successfully enabled.")
+
+        End If
+    End Sub
+    Private Sub RegistrySlider_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RegistrySlider.Click
+        'See if password protected
+        If isPwdEnabled = True Then
+            Lightbox.Show()
+            Dim passwordPrompt As New AskPassword
+            passwordPrompt.ShowDialog()
+            If Not passwordPrompt.DialogResult = System.Windows.Forms.DialogResult.OK Then
+                Return
+            End If
+        End If
+
+        'Enable Regedit
+        If RegistrySlider.Tag Is "On" Then
+            REG_EnableRegedit()
+            RegistrySlider.Image = My.Resources.slidersmalloff
+            RegistryStatus.Image = My.Resources.atticon
+            RegistrySlider.Tag = "Off"
+            RegistryStatus.Tag = "Off"
+            StatusBottomColorProgress("Registry Editor Protection has been successfully disabled.")
+        Else  'Disable Regedit
+            REG_DisableRegedit()
+            RegistrySlider.Image = My.Resources.slidersmallon
+            RegistryStatus.Image = My.Resources.tickicon
+            RegistrySlider.Tag = "On"
+            RegistryStatus.Tag = "On"
+            StatusBottomColorSuccess("Registry Editor Protection has been successfully enabled.")
+        End If
+
+        'Determine One-Click
+        If WriteProtectSlider.Tag Is "On" And AutorunSlider.Tag Is "On" And RegistrySlider.Tag Is "On" Then
+            OneClickBox.Tag = "On"
+            clickd = True
+            If checkd = True Then
+                OneClickBox.Image = My.Resources.sliderbigon
+            Else
+                OneClickBox.Image = My.Resources.sliderbigond
+            End If
+            Label3.Text = "USB Fully Protected"
+            Label4.Text = "All your USB are fully protected. Your valuable files contained in" & vbNewLine & _
+                "your USB storage devices are secured from being modified or deleted."
+            If StatusUpPanel.BackColor = ColorTranslator.FromHtml("#eb6553") Then
+                Visual.FadeColor(StatusUpPanel, "BackColor", ColorTranslator.FromHtml("#eb6553"), ColorTranslator.FromHtml("#baed61"), 30, 40)
+            End If
+        Else
+            OneClickBox.Tag = "Off"
+            clickd = False
+            If checkd = True Then
+                OneClickBox.Image = My.Resources.sliderbigoff
+            Else
+                OneClickBox.Image = My.Resources.sliderbigoffd
+            End If
+            Label3.Text = "USB Partially Protected"
+            Label4.Text = "Your USB are partially protected. Your valuable files contained in" & vbNewLine & _
+                "your USB storage devices still can be modified or deleted."
+            If StatusUpPanel.BackColor = ColorTranslator.FromHtml("#baed61") Then
+                Visual.FadeColor(StatusUpPanel, "BackColor", ColorTranslator.FromHtml("#baed61"), ColorTranslator.FromHtml("#eb6553"), 30, 40)
+            End If
+        End If
+    End Sub
+    Private Sub AutorunSlider_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutorunSlider.Click
+        'See if password protected
+        If isPwdEnabled = True Then
+            Lightbox.Show()
+            Dim passwordPrompt As New AskPassword
+            passwordPrompt.ShowDialog()
+            If Not passwordPrompt.DialogResult = Windows.Forms.DialogResult.OK Then
+                Return
+            End If
+        End If
+
+        If checkd = True Then
+            If AutorunSlider.Tag Is "On" Then
+                Autorun_Enable()
+                AutorunSlider.Image = My.Resources.slidersmalloff
+                AutorunStatus.Image = My.Resources.atticon
+                AutorunSlider.Tag = "Off"
+                AutorunStatus.Tag = "Off"
+                StatusBottomColorProgress("USB Device Autorun has been successfully disabled.")
+            Else
+                Autorun_Disable()
+                AutorunSlider.Image = My.Resources.slidersmallon
+                AutorunStatus.Image = My.Resources.tickicon
+                AutorunSlider.Tag = "On"
+                AutorunStatus.Tag = "On"
+                StatusBottomColorSuccess("USB Device Autorun has been successfully enabled.")
+            End If
+        End If
+        OneClick_getStatus()
+    End Sub
+    Private Sub LockUSBBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LockUSBBox.Click
+        'See if password protected
+        If isPwdEnabled = True Then
+            Lightbox.Show()
+            Dim passwordPrompt As New AskPassword
+            passwordPrompt.ShowDialog()
+            If Not passwordPrompt.DialogResult = Windows.Forms.DialogResult.OK Then
+                Return
+            End If
+        End If
+
+        'Disable all other storage device
+        If LockUSBBox.Tag Is "On" Then
+            USB_enableAllStorageDevices()
+            DeviceLockSlider.Image = My.Resources.slidersmalloff
+            DeviceLockStatus.Image = My.Resources.atticon
+            LockUSBBox.Image = My.Resources.sliderbigoff
+            DeviceLockSlider.Tag = "Off"
+            DeviceLockStatus.Tag = "Off"
+            LockUSBBox.Tag = "Off"
+            If WriteProtectSlider.Tag Is "On" Then
+                WriteProtectSlider.Image = My.Resources.slidersmallon
+                checkd = True
+            Else
+                WriteProtectSlider.Image = My.Resources.slidersmalloff
+                checkd = True
+            End If
+            If AutorunSlider.Tag Is "On" Then
+                AutorunSlider.Image = My.Resources.slidersmallon
+                checkd = True
+            Else
+                AutorunSlider.Image = My.Resources.slidersmalloff
+                checkd = True
+            End If
+            If OneClickBox.Tag Is "On" Then
+                OneClickBox.Image = My.Resources.sliderbigon
+                clickd = True
+            Else
+                OneClickBox.Image = My.Resources.sliderbigoff
+                checkd = True
+            End If
+            StatusBottomColorProgress("USB Devices Lock has been successfully disabled.")
+        Else
+            USB_disableAllStorageDevices()
+            DeviceLockSlider.Image = My.Resources.slidersmallon
+            DeviceLockStatus.Image = My.Resources.tickicon
+            LockUSBBox.Image = My.Resources.sliderbigon
+            DeviceLockSlider.Tag = "On"
+            DeviceLockStatus.Tag = "On"
+            LockUSBBox.Tag = "On"
+
+            If WriteProtectSlider.Tag Is "On" Then
+                WriteProtectSlider.Image = My.Resources.slidersmallond
+                checkd = False
+            Else
+                WriteProtectSlider.Image = My.Resources.slidersmalloffd
+                checkd = False
+            End If
+            If AutorunSlider.Tag Is "On" Then
+                AutorunSlider.Image = My.Resources.slidersmallond
+                checkd = False
+            Else
+                AutorunSlider.Image = My.Resources.slidersmalloffd
+                checkd = False
+            End If
+            If OneClickBox.Tag Is "On" Then
+                OneClickBox.Image = My.Resources.sliderbigond
+                clickd = False
+            Else
+                OneClickBox.Image = My.Resources.sliderbigoffd
+                clickd = False
+            End If
+            StatusBottomColorSuccess("USB Devices Lock has been successfully enabled.")
+        End If
+    End Sub
+    Private Sub OneClickBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OneClickBox.Click
+        'See if password protected
+        If isPwdEnabled = True Then
+            Lightbox.Show()
+            Dim passwordPrompt As New AskPassword
+            passwordPrompt.ShowDialog()
+            If Not passwordPrompt.DialogResult = Windows.Forms.DialogResult.OK Then
+                Return
+            End If
+        End If
+
+        If checkd = True Then
+            If OneClickBox.Tag Is "On" Then
+                'Make Write Protect Disable
+                WriteProtectSlider.Tag = "Off"
+                AutorunSlider.Tag = "Off"
+                RegistrySlider.Tag = "Off"
+                OneClickBox.Tag = "Off"
+                WriteProtectSlider.Image = My.Resources.slidersmalloff
+                AutorunSlider.Image = My.Resources.slidersmalloff
+                RegistrySlider.Image = My.Resources.slidersmalloff
+                WriteProtectStatus.Image = My.Resources.atticon
+                AutorunStatus.Image = My.Resources.atticon
+                RegistryStatus.Image = My.Resources.atticon
+                OneClickBox.Image = My.Resources.sliderbigoff
+                USB_disableWriteProtect()
+                Autorun_Enable()
+                REG_EnableRegedit()
+                StatusBottomColorProgress("One-Click Protection has been successfully disabled.")
+            Else
+                WriteProtectSlider.Tag = "On"
+                AutorunSlider.Tag = "On"
+                RegistrySlider.Tag = "On"
+                OneClickBox.Tag = "On"
+                WriteProtectSlider.Image = My.Resources.slidersmallon
+                AutorunSlider.Image = My.Resources.slidersmallon
+                RegistrySlider.Image = My.Resources.slidersmallon
+                WriteProtectStatus.Image = My.Resources.tickicon
+                AutorunStatus.Image = My.Resources.tickicon
+                RegistryStatus.Image = My.Resources.tickicon
+                OneClickBox.Image = My.Resources.sliderbigon
+                USB_enableWriteProtect()
+                Autorun_Disable()
+                REG_DisableRegedit()
+                StatusBottomColorSuccess("One-Click Protection has been successfully enabled.")
+            End If
+            OneClick_getStatus()
+        End If
+
+    End Sub
+    Private Sub PasswordSlider_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasswordSlider.Click
+        Lightbox.Show()
+        If isPwdEnabled Then
+            DisablePassword.Show()
+            DisablePassword.BringToFront()
+        Else
+            SetPassword.Show()
+            SetPassword.BringToFront()
+        End If
+    End Sub
+
+#End Region
+
+#Region "Change Password Form"
+
+    Private Sub currentextbox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles currentextbox.TextChanged
+        'Is current pass correct
+        If ConfirmPwd(currentextbox.Text) Then
+            currentpic.Image = My.Resources.textboxborderc
+            currentextbox.Tag = "On"
+            ErrorPassNotC.Visible = False
+        Else
+            currentpic.Image = My.Resources.textboxborderw
+            currentextbox.Tag = "Off"
+        End If
+        ValidateButton()
+    End Sub
+
+    Private Sub newtextbox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles newtextbox.TextChanged
+        'Is current pass correct
+        If Not ConfirmPwd(currentextbox.Text) Then
+            newtextbox.Text = Nothing
+            currentextbox.Focus()
+            currentpic.Image = My.Resources.textboxborderw
+            ErrorPassNotC.Visible = True
+        ElseIf newtextbox.Text.Length > 5 Then 'Is changed pass correct
+            newpic.Image = My.Resources.textboxborderc
+            ErrorPassMin.Visible = False
+            newtextbox.Tag = "On"
+        Else
+            newtextbox.Tag = "Off"
+            If ErrorPassMin.Visible = True Then
+                newpic.Image = My.Resources.textboxborderw
+            Else
+                newpic.Image = My.Resources.textboxborder
+            End If
+        End If
+        ValidateButton()
+    End Sub
+
+    Private Sub newtextbox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles newtextbox.Click
+        'Is current pass correct
+        If Not ConfirmPwd(currentextbox.Text) Then
+            newtextbox.Text = Nothing
+            currentextbox.Focus()
+            currentpic.Image = My.Resources.textboxborderw
+            ErrorPassNotC.Visible = True
+
+        End If
+    End Sub
+
+    Private Sub confirmtextbox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles confirmtextbox.TextChanged
+        'Is current pass correct
+        If Not ConfirmPwd(currentextbox.Text) Then
+            confirmtextbox.Text = Nothing
+            currentextbox.Focus()
+            currentpic.Image = My.Resources.textboxborderw
+            ErrorPassNotC.Visible = True
+        ElseIf newtextbox.Text.Length < 6 Then 'Is changed pass correct
+            confirmtextbox.Text = Nothing
+            newtextbox.Focus()
+            newpic.Image = My.Resources.textboxborderw
+            ErrorPassMin.Visible = True
+        ElseIf confirmtextbox.Text = newtextbox.Text Then 'If confirm pass is same as changed pass
+            confirmpic.Image = My.Resources.textboxborderc
+            confirmtextbox.Tag = "On"
+            changepassbutton.Image = My.Resources.changepassworde
+        Else
+            confirmpic.Image = My.Resources.textboxborderw
+            confirmtextbox.Tag = "Off"
+            changepassbutton.Image = My.Resources.changepasswordd
+
+        End If
+        ValidateButton()
+    End Sub
+
+    Private Sub confirmtextbox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles confirmtextbox.Click
+        'Is current pass correct
+        If Not ConfirmPwd(currentextbox.Text) Then
+            confirmtextbox.Text = Nothing
+            currentextbox.Focus()
+            currentpic.Image = My.Resources.textboxborderw
+            ErrorPassNotC.Visible = True
+        ElseIf newtextbox.Text.Length < 6 Then 'Is changed pass correct
+            confirmtextbox.Text = Nothing
+            newtextbox.Focus()
+            newpic.Image = My.Resources.textboxborderw
+            ErrorPassMin.Visible = True
+        ElseIf confirmtextbox.Text = newtextbox.Text Then 'If confirm pass is same as changed pass
+            confirmpic.Image = My.Resources.textboxborderc
+            confirmtextbox.Tag = "On"
+            changepassbutton.Image = My.Resources.changepassworde
+        Else
+            confirmpic.Image = My.Resources.textboxborderw
+            confirmtextbox.Tag = "Off"
+            changepassbutton.Image = My.Resources.changepasswordd
+
+        End If
+        ValidateButton()
+    End Sub
+
+    Private Sub StorePassword(ByVal newPwdEncrypted As String)
+        Try
+            Dim objWriter As New System.IO.StreamWriter(New System.IO.FileStream(strPwdFilePath, System.IO.FileMode.Create, System.IO.FileAccess.Write))
+            objWriter.Write(newPwdEncrypted)
+            objWriter.Close()
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Private Sub changepassbutton_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles changepassbutton.MouseLeave
+        If changepassbutton.Tag Is "On" Then
+            changepassbutton.Image = My.Resources.changepassworde
+        End If
+    End Sub
+
+    Private Sub changepassbutton_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles changepassbutton.MouseEnter
+        If changepassbutton.Tag Is "On" Then
+            changepassbutton.Image = My.Resources.changepasswordh
+        End If
+    End Sub
+
+    Private Sub changepassbutton_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles changepassbutton.MouseDown
+        If changepassbutton.Tag Is "On" Then
+            changepassbutton.Image = My.Resources.changepasswordp
+        End If
+    End Sub
+
+    Private Sub schangepassbutton_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles changepassbutton.MouseUp
+        If changepassbutton.Tag Is "On" Then
+            changepassbutton.Image = My.Resources.changepasswordh
+        End If
+    End Sub
+
+    Private Sub changepassbutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles changepassbutton.Click
+        If changepassbutton.Tag = "On" Then
+
+            Dim newPwdEncrypted As String = MD5Hash(newtextbox.Text)
+            StorePassword(newPwdEncrypted)
+
+            isPwdEnabled = True
+            StatusBottomColorSuccess("Password succesfully changed.")
+            CheckPasswordStatus()
+
+            confirmtextbox.Tag = "Off"
+            newtextbox.Tag = "Off"
+            currentextbox.Tag = "Off"
+            confirmtextbox.Clear()
+            newtextbox.Clear()
+            currentextbox.Clear()
+            changepassbutton.Tag = "Off"
+            changepassbutton.Image = My.Resources.changepasswordd
+            confirmpic.Image = My.Resources.textboxborder
+            newpic.Image = My.Resources.textboxborder
+            currentpic.Image = My.Resources.textboxborder
+            ErrorPassMin.Visible = False
+            ErrorPassNotC.Visible = False
+
+        End If
+    End Sub
+
+    Private Sub ValidateButton()
+        If confirmtextbox.Tag = "On" And newtextbox.Tag = "On" And currentextbox.Tag = "On" Then
+            changepassbutton.Tag = "On"
+            changepassbutton.Image = My.Resources.changepassworde
+        Else
+            changepassbutton.Tag = "Off"
+            changepassbutton.Image = My.Resources.changepasswordd
+        End If
+    End Sub
+
+#End Region
+
+#Region "Status Update"
+    Public Sub StatusBottomColorSuccess(ByVal label As String)
+        Dim CurrentColor As String = ColorTranslator.ToHtml(StatusBottom.BackColor)
+        StatusLabel.Text = label
+        Visual.FadeColor(StatusBottom, "BackColor", ColorTranslator.FromHtml(CurrentColor), ColorTranslator.FromHtml("#9fd148"), 10, 20)
+    End Sub
+
+    Public Sub StatusBottomColorProgress(ByVal label As String)
+        Dim CurrentColor As String = ColorTranslator.ToHtml(StatusBottom.BackColor)
+        StatusLabel.Text = label
+        Visual.FadeColor(StatusBottom, "BackColor", ColorTranslator.FromHtml(CurrentColor), ColorTranslator.FromHtml("#f99645"), 10, 20)
+    End Sub
+
+    Public Sub StatusBottomColorError(ByVal label As String)
+        Dim CurrentColor As String = ColorTranslator.ToHtml(StatusBottom.BackColor)
+        StatusLabel.Text = label
+        Visual.FadeColor(StatusBottom, "BackColor", ColorTranslator.FromHtml(CurrentColor), ColorTranslator.FromHtml("#eb6553"), 10, 20)
+    End Sub
+
+    Public Sub StatusBottomColorBack(ByVal label As String)
+        Dim CurrentColor As String = ColorTranslator.ToHtml(StatusBottom.BackColor)
+        StatusLabel.Text = label
+        Visual.FadeColor(StatusBottom, "BackColor", ColorTranslator.FromHtml(CurrentColor), ColorTranslator.FromHtml("#61c0ed"), 10, 20)
+    End Sub
+#End Region
+
+#Region "Other Control"
+
+    Private Sub PasswordSlider_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasswordSlider.MouseEnter
+        If isPwdEnabled Then
+            StatusBottomColorBack("Disable Password Protection")
+        Else
+            StatusBottomColorBack("Enable Password Protection")
+        End If
+    End Sub
+
+    Private Sub RefreshButton_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshButton.MouseLeave
+        RefreshButton.Image = My.Resources.refreshe
+    End Sub
+
+    Private Sub RefreshButton_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshButton.MouseEnter
+        RefreshButton.Image = My.Resources.refreshh
+    End Sub
+
+    Private Sub RefreshButton_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RefreshButton.MouseDown
+        RefreshButton.Image = My.Resources.refreshp
+    End Sub
+
+    Private Sub RefreshButton_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RefreshButton.MouseUp
+        RefreshButton.Image = My.Resources.refreshh
+    End Sub
+
+    Private Sub RefreshButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshButton.Click
+        RefreshFlowPanel()
+    End Sub
+
+
+#End Region
+
+End Class
