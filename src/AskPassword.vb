@@ -45,6 +45,12 @@ Partial Public Class AskPassword
 #End Region
 
 #Region " Custom Top Panel "
+    Private Sub TopPanel_MouseDown(sender As Object, e As MouseEventArgs)
+        allowCoolMove = True
+        myCoolPoint = New Point(e.X, e.Y)
+        Me.Cursor = Cursors.SizeAll
+    End Sub
+
     Private Sub TopPanel_Paint(sender As Object, e As PaintEventArgs) Handles TopPanel.Paint
         TopPanel.BackColor = System.Drawing.ColorTranslator.FromHtml("#61c0ed")
     End Sub
@@ -137,7 +143,7 @@ Partial Public Class AskPassword
     ''' FileMode.Create replaces any existing file at strPwdFilePath. Failures are swallowed, so the
     ''' caller gets no signal.
     ''' </summary>
-    Private Sub StorePassword(ByVal newPwdEncrypted As String)
+    Protected Sub StorePassword(ByVal newPwdEncrypted As String)
         Try
             Dim tw As New System.IO.StreamWriter( _
                     New System.IO.FileStream(strPwdFilePath, IO.FileMode.Create, IO.FileAccess.Write))

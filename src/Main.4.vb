@@ -116,36 +116,7 @@ Partial Public Class Main
             StatusBottomColorSuccess("Registry Editor Protection has been successfully enabled.")
         End If
 
-        'Determine One-Click
-        If WriteProtectSlider.Tag Is "On" And AutorunSlider.Tag Is "On" And RegistrySlider.Tag Is "On" Then
-            OneClickBox.Tag = "On"
-            clickd = True
-            If checkd = True Then
-                OneClickBox.Image = My.Resources.sliderbigon
-            Else
-                OneClickBox.Image = My.Resources.sliderbigond
-            End If
-            Label3.Text = "USB Fully Protected"
-            Label4.Text = "All your USB are fully protected. Your valuable files contained in" & vbNewLine & _
-                "your USB storage devices are secured from being modified or deleted."
-            If StatusUpPanel.BackColor = ColorTranslator.FromHtml("#eb6553") Then
-                Visual.FadeColor(StatusUpPanel, "BackColor", ColorTranslator.FromHtml("#eb6553"), ColorTranslator.FromHtml("#baed61"), 30, 40)
-            End If
-        Else
-            OneClickBox.Tag = "Off"
-            clickd = False
-            If checkd = True Then
-                OneClickBox.Image = My.Resources.sliderbigoff
-            Else
-                OneClickBox.Image = My.Resources.sliderbigoffd
-            End If
-            Label3.Text = "USB Partially Protected"
-            Label4.Text = "Your USB are partially protected. Your valuable files contained in" & vbNewLine & _
-                "your USB storage devices still can be modified or deleted."
-            If StatusUpPanel.BackColor = ColorTranslator.FromHtml("#baed61") Then
-                Visual.FadeColor(StatusUpPanel, "BackColor", ColorTranslator.FromHtml("#baed61"), ColorTranslator.FromHtml("#eb6553"), 30, 40)
-            End If
-        End If
+        OneClick_getStatus()
     End Sub
     Private Sub AutorunSlider_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutorunSlider.Click
         'See if password protected

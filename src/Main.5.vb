@@ -283,8 +283,6 @@ Partial Public Class Main
         EjectButton.Tag = "On"
     End Sub
 
-    Private Const WM_DEVICECHANGE As Integer = &H219
-
     Protected Overrides Sub WndProc(ByRef M As System.Windows.Forms.Message)
         Try
             ' The flag is cleared while a helper tool runs, so the ejects and re-enables it causes

@@ -61,6 +61,12 @@ Partial Public Class SetPassword
         Me.Close()
     End Sub
 
+    Private Sub TopPanel_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        allowCoolMove = True
+        myCoolPoint = New Point(e.X, e.Y)
+        Me.Cursor = Cursors.SizeAll
+    End Sub
+
     Private Sub TopPanel_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles TopPanel.MouseMove
 
         If allowCoolMove = True Then
