@@ -304,7 +304,7 @@ Partial Public Class Main
     Private Sub newtextbox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles newtextbox.TextChanged
         'Is current pass correct
         If Not ConfirmPwd(currentextbox.Text) Then
-            newtextbox.Text = Nothing
+            newtextbox.Text = ""
             currentextbox.Focus()
             currentpic.Image = My.Resources.textboxborderw
             ErrorPassNotC.Visible = True
@@ -337,12 +337,12 @@ Partial Public Class Main
     Private Sub confirmtextbox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles confirmtextbox.TextChanged
         'Is current pass correct
         If Not ConfirmPwd(currentextbox.Text) Then
-            confirmtextbox.Text = Nothing
+            confirmtextbox.Text = ""
             currentextbox.Focus()
             currentpic.Image = My.Resources.textboxborderw
             ErrorPassNotC.Visible = True
         ElseIf newtextbox.Text.Length < 6 Then 'Is changed pass correct
-            confirmtextbox.Text = Nothing
+            confirmtextbox.Text = ""
             newtextbox.Focus()
             newpic.Image = My.Resources.textboxborderw
             ErrorPassMin.Visible = True

@@ -104,7 +104,7 @@ Partial Public Class SetPassword
 
     Private Sub confirmpasswordtextbox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles confirmpasswordtextbox.TextChanged
         If newpasswordtextbox.Text.Length < 6 Then
-            confirmpasswordtextbox.Text = Nothing
+            confirmpasswordtextbox.Text = ""
             newpasswordtextbox.Focus()
             newpasspic.Image = My.Resources.textboxborderw
             ErrorLength.Visible = True
