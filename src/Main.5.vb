@@ -588,6 +588,19 @@ Partial Public Class Main
     End Sub
 
 
+    Private Sub ReloadAllBackground_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles ReloadAllBackground.ProgressChanged
+        ' 0: a drive starts, 1: it reloaded, 2: it failed. The user state is its label text.
+        Dim place As String = " (" + numcount.ToString() + " of " + totalnumcount.ToString() + ")"
+        Select Case e.ProgressPercentage
+            Case 0
+                StatusBottomColorProgress("Reloading " + e.UserState + place)
+            Case 1
+                StatusBottomColorSuccess("Successfully reloaded " + e.UserState + place)
+            Case 2
+                StatusBottomColorError("ERROR : Failed to reload " + e.UserState + place)
+        End Select
+    End Sub
+
     Private Sub ReloadAllBackground_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles ReloadAllBackground.RunWorkerCompleted
 
         StatusBottomColorSuccess("Succesfully reloaded all " + totalnumcount.ToString() + " USB drives.")

@@ -1,7 +1,7 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Runs a test's steps on a UI thread of its own, with Main started as the program starts it, on a
+''' Runs each test's steps on one UI thread, with Main started as the program starts it, on a
 ''' registry and a password file of the tests' own.
 ''' </summary>
 Public NotInheritable Class Fixture
@@ -17,6 +17,10 @@ Public NotInheritable Class Fixture
         ' Mono keeps HKLM under MONO_REGISTRY_PATH; it is read at the first registry access.
         IO.Directory.CreateDirectory(Folder)
         Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", Folder)
+        ' Main writes its device helpers to the temp folder only when absent: drop an earlier build's.
+        For Each helper As String In {"devin.dll", "devout.dll", "devin64.dll", "devout64.dll"}
+            IO.File.Delete(IO.Path.Combine(IO.Path.GetTempPath(), helper))
+        Next
     End Sub
 
     Private Sub New()
@@ -24,7 +28,7 @@ Public NotInheritable Class Fixture
 
     ''' <summary>
     ''' Seeds the four switches (Nothing leaves the value missing) and the shipped password file,
-    ''' then runs the steps on a new UI thread and closes every form it left open.
+    ''' then runs the steps on the UI thread and closes every form they left open.
     ''' </summary>
     Public Shared Sub Run(ByVal steps As Action, Optional ByVal writeProtect As Object = Nothing, Optional ByVal usbstorStart As Object = Nothing, Optional ByVal autorun As Object = Nothing, Optional ByVal regedit As Object = Nothing)
         Seed(WriteProtectKey, "WriteProtect", writeProtect)
@@ -35,22 +39,44 @@ Public NotInheritable Class Fixture
         IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "pwd.dat"), Program.strPwdFilePath, True)
 
         Dim failure As Exception = Nothing
-        Dim ui As New Threading.Thread(Sub()
-                                           Try
-                                               steps()
-                                           Catch ex As Exception
-                                               failure = ex
-                                           Finally
-                                               For Each form As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                                   form.Dispose()
-                                               Next
-                                           End Try
-                                       End Sub)
-        ui.SetApartmentState(Threading.ApartmentState.STA)
-        ui.Start()
-        ui.Join()
+        Dim done As New Threading.ManualResetEventSlim()
+        Work.Add(Sub()
+                     Try
+                         steps()
+                     Catch ex As Exception
+                         failure = ex
+                     Finally
+                         For Each form As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                             form.Dispose()
+                         Next
+                         done.Set()
+                     End Try
+                 End Sub)
+        done.Wait()
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
+
+    Private Shared ReadOnly Work As New Collections.Concurrent.BlockingCollection(Of Action)
+
+    ''' <summary>
+    ''' The one UI thread that runs every test's steps, as the program has one: under Mono the forms'
+    ''' synchronization context posts to the thread that first made one.
+    ''' </summary>
+    Private Shared ReadOnly UiThread As Threading.Thread = StartUiThread()
+
+    Private Shared Function StartUiThread() As Threading.Thread
+        Dim ui As New Threading.Thread(Sub()
+                                           ' As Application.Run does: workers report back on this thread
+                                           Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+                                           For Each steps As Action In Work.GetConsumingEnumerable()
+                                               steps()
+                                           Next
+                                       End Sub)
+        ui.IsBackground = True
+        ui.SetApartmentState(Threading.ApartmentState.STA)
+        ui.Start()
+        Return ui
+    End Function
 
     Private Shared Sub Seed(ByVal key As String, ByVal name As String, ByVal value As Object)
         Dim path As String = key.Substring(key.IndexOf("\"c) + 1)
