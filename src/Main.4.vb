@@ -8,6 +8,147 @@ Partial Public Class Main
 #End Region
 
 #Region "Controls"
+
+#Region "Side navigation"
+    ''' <summary>
+    ''' The tabs are 2 px wide, so the side icons switch the pages. The selected page's icon keeps
+    ''' its "a" image.
+    ''' </summary>
+    Private Sub ShowPage(ByVal page As TabPage)
+        DotNetBarTabcontrol1.SelectedTab = page
+        ProtectionIcon.Image = If(page Is TabPage1, My.Resources.protectiona, My.Resources.protection)
+        USBStorageIcon.Image = If(page Is TabPage2, My.Resources.usbstoragea, My.Resources.usbstorage)
+        SecurityIcon.Image = If(page Is TabPage3, My.Resources.securitya, My.Resources.security)
+    End Sub
+
+    Private Sub ProtectionIcon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProtectionIcon.Click
+        ShowPage(TabPage1)
+    End Sub
+
+    Private Sub USBStorageIcon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles USBStorageIcon.Click
+        ShowPage(TabPage2)
+    End Sub
+
+    Private Sub SecurityIcon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecurityIcon.Click
+        ShowPage(TabPage3)
+    End Sub
+
+    Private Sub ProtectionIcon_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProtectionIcon.MouseEnter, ProtectionIcon.MouseUp
+        If Not DotNetBarTabcontrol1.SelectedTab Is TabPage1 Then ProtectionIcon.Image = My.Resources.protectionh
+    End Sub
+
+    Private Sub ProtectionIcon_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ProtectionIcon.MouseDown
+        If Not DotNetBarTabcontrol1.SelectedTab Is TabPage1 Then ProtectionIcon.Image = My.Resources.protectionp
+    End Sub
+
+    Private Sub ProtectionIcon_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProtectionIcon.MouseLeave
+        If Not DotNetBarTabcontrol1.SelectedTab Is TabPage1 Then ProtectionIcon.Image = My.Resources.protection
+    End Sub
+
+    Private Sub USBStorageIcon_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles USBStorageIcon.MouseEnter, USBStorageIcon.MouseUp
+        If Not DotNetBarTabcontrol1.SelectedTab Is TabPage2 Then USBStorageIcon.Image = My.Resources.usbstorageh
+    End Sub
+
+    Private Sub USBStorageIcon_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles USBStorageIcon.MouseDown
+        If Not DotNetBarTabcontrol1.SelectedTab Is TabPage2 Then USBStorageIcon.Image = My.Resources.usbstoragep
+    End Sub
+
+    Private Sub USBStorageIcon_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles USBStorageIcon.MouseLeave
+        If Not DotNetBarTabcontrol1.SelectedTab Is TabPage2 Then USBStorageIcon.Image = My.Resources.usbstorage
+    End Sub
+
+    Private Sub SecurityIcon_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecurityIcon.MouseEnter, SecurityIcon.MouseUp
+        If Not DotNetBarTabcontrol1.SelectedTab Is TabPage3 Then SecurityIcon.Image = My.Resources.securityh
+    End Sub
+
+    Private Sub SecurityIcon_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SecurityIcon.MouseDown
+        If Not DotNetBarTabcontrol1.SelectedTab Is TabPage3 Then SecurityIcon.Image = My.Resources.securityp
+    End Sub
+
+    Private Sub SecurityIcon_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecurityIcon.MouseLeave
+        If Not DotNetBarTabcontrol1.SelectedTab Is TabPage3 Then SecurityIcon.Image = My.Resources.security
+    End Sub
+
+    Private Sub AboutIcon_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutIcon.MouseEnter, AboutIcon.MouseUp
+        AboutIcon.Image = My.Resources.abouth
+    End Sub
+
+    Private Sub AboutIcon_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles AboutIcon.MouseDown
+        AboutIcon.Image = My.Resources.aboutp
+    End Sub
+
+    Private Sub AboutIcon_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutIcon.MouseLeave
+        AboutIcon.Image = My.Resources.about
+    End Sub
+#End Region
+
+#Region "Banner"
+    Private Sub BannerTopPanel_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles BannerTopPanel.Paint
+        BannerTopPanel.BackColor = ColorTranslator.FromHtml("#61c0ed")
+    End Sub
+
+    Private Sub BannerTopPanel_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BannerTopPanel.MouseDown
+        allowCoolMove = True
+        myCoolPoint = New Point(e.X, e.Y)
+        Me.Cursor = Cursors.SizeAll
+    End Sub
+
+    Private Sub BannerTopPanel_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BannerTopPanel.MouseMove
+        If allowCoolMove = True Then
+            Me.Location = New Point(Me.Location.X + e.X - myCoolPoint.X, Me.Location.Y + e.Y - myCoolPoint.Y)
+        End If
+    End Sub
+
+    Private Sub BannerTopPanel_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BannerTopPanel.MouseUp
+        allowCoolMove = False
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub CloseBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseBox.Click
+        Me.Close()
+    End Sub
+
+    Private Sub CloseBox_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseBox.MouseEnter, CloseBox.MouseUp
+        CloseBox.Image = My.Resources.closeh
+    End Sub
+
+    Private Sub CloseBox_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles CloseBox.MouseDown
+        CloseBox.Image = My.Resources.closep
+    End Sub
+
+    Private Sub CloseBox_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseBox.MouseLeave
+        CloseBox.Image = My.Resources.close
+    End Sub
+
+    Private Sub MinimizeBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MinimizeBox.Click
+        Me.WindowState = FormWindowState.Minimized
+    End Sub
+
+    Private Sub MinimizeBox_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MinimizeBox.MouseEnter, MinimizeBox.MouseUp
+        MinimizeBox.Image = My.Resources.minimizeh
+    End Sub
+
+    Private Sub MinimizeBox_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MinimizeBox.MouseDown
+        MinimizeBox.Image = My.Resources.minimizep
+    End Sub
+
+    Private Sub MinimizeBox_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MinimizeBox.MouseLeave
+        MinimizeBox.Image = My.Resources.minimize
+    End Sub
+
+    Private Sub FeedbackBox_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FeedbackBox.MouseEnter, FeedbackBox.MouseUp
+        FeedbackBox.Image = My.Resources.feedbackh
+    End Sub
+
+    Private Sub FeedbackBox_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles FeedbackBox.MouseDown
+        FeedbackBox.Image = My.Resources.feedbackp
+    End Sub
+
+    Private Sub FeedbackBox_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FeedbackBox.MouseLeave
+        FeedbackBox.Image = My.Resources.feedback
+    End Sub
+#End Region
+
 #End Region
 
 #Region "Sliders"

@@ -158,7 +158,14 @@ Public NotInheritable Class Fixture
     ''' Raises a control's Click as a user's click does, so the program's Handles wiring runs.
     ''' </summary>
     Public Shared Sub Click(ByVal control As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(control, New Object() {EventArgs.Empty})
+        Raise(control, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>
+    ''' Raises an event of a control through its protected On... method, e.g. OnMouseDown.
+    ''' </summary>
+    Public Shared Sub Raise(ByVal control As Control, ByVal method As String, ByVal args As EventArgs)
+        GetType(Control).GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(control, New Object() {args})
     End Sub
 
 End Class
