@@ -103,4 +103,48 @@ Partial Public Class Main
 
 #End Region
 
+#Region "Update check"
+    ''' <summary>
+    ''' Reads the update server's three lines (version, product image, download link) and reports
+    ''' progress when the version is newer than this program's. Any failure ends in
+    ''' RunWorkerCompleted's e.Error and shows nothing.
+    ''' </summary>
+    Private Sub UpdateBackground_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles UpdateBackground.DoWork
+        Dim lines As String()
+        Using client As New Net.WebClient
+            lines = client.DownloadString(My.Settings.UpdateUrl).Split(New String() {vbCrLf, vbLf}, StringSplitOptions.None)
+        End Using
+        version = lines(0).Trim()
+        productimage = lines(1).Trim()
+        productdownloadlink = lines(2).Trim()
+        If New Version(version) > My.Application.Info.Version Then
+            UpdateBackground.ReportProgress(100)
+        End If
+    End Sub
+
+    Private Sub UpdateBackground_ProgressChanged(ByVal sender As System.Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles UpdateBackground.ProgressChanged
+        UpdateBox.Visible = True
+    End Sub
+
+    Private Sub UpdateBackground_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles UpdateBackground.RunWorkerCompleted
+        UpdateBackground.Dispose()
+    End Sub
+
+    Private Sub UpdateBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateBox.Click
+        Process.Start(productdownloadlink)
+    End Sub
+
+    Private Sub UpdateBox_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateBox.MouseEnter, UpdateBox.MouseUp
+        UpdateBox.Image = My.Resources.updateh
+    End Sub
+
+    Private Sub UpdateBox_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles UpdateBox.MouseDown
+        UpdateBox.Image = My.Resources.updatep
+    End Sub
+
+    Private Sub UpdateBox_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateBox.MouseLeave
+        UpdateBox.Image = My.Resources.update
+    End Sub
+#End Region
+
 End Class
