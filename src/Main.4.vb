@@ -34,39 +34,39 @@ Partial Public Class Main
     End Sub
 
     Private Sub ProtectionIcon_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProtectionIcon.MouseEnter, ProtectionIcon.MouseUp
-        If Not DotNetBarTabcontrol1.SelectedTab Is TabPage1 Then ProtectionIcon.Image = My.Resources.protectionh
+        If DotNetBarTabcontrol1.SelectedTab IsNot TabPage1 Then ProtectionIcon.Image = My.Resources.protectionh
     End Sub
 
     Private Sub ProtectionIcon_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ProtectionIcon.MouseDown
-        If Not DotNetBarTabcontrol1.SelectedTab Is TabPage1 Then ProtectionIcon.Image = My.Resources.protectionp
+        If DotNetBarTabcontrol1.SelectedTab IsNot TabPage1 Then ProtectionIcon.Image = My.Resources.protectionp
     End Sub
 
     Private Sub ProtectionIcon_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProtectionIcon.MouseLeave
-        If Not DotNetBarTabcontrol1.SelectedTab Is TabPage1 Then ProtectionIcon.Image = My.Resources.protection
+        If DotNetBarTabcontrol1.SelectedTab IsNot TabPage1 Then ProtectionIcon.Image = My.Resources.protection
     End Sub
 
     Private Sub USBStorageIcon_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles USBStorageIcon.MouseEnter, USBStorageIcon.MouseUp
-        If Not DotNetBarTabcontrol1.SelectedTab Is TabPage2 Then USBStorageIcon.Image = My.Resources.usbstorageh
+        If DotNetBarTabcontrol1.SelectedTab IsNot TabPage2 Then USBStorageIcon.Image = My.Resources.usbstorageh
     End Sub
 
     Private Sub USBStorageIcon_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles USBStorageIcon.MouseDown
-        If Not DotNetBarTabcontrol1.SelectedTab Is TabPage2 Then USBStorageIcon.Image = My.Resources.usbstoragep
+        If DotNetBarTabcontrol1.SelectedTab IsNot TabPage2 Then USBStorageIcon.Image = My.Resources.usbstoragep
     End Sub
 
     Private Sub USBStorageIcon_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles USBStorageIcon.MouseLeave
-        If Not DotNetBarTabcontrol1.SelectedTab Is TabPage2 Then USBStorageIcon.Image = My.Resources.usbstorage
+        If DotNetBarTabcontrol1.SelectedTab IsNot TabPage2 Then USBStorageIcon.Image = My.Resources.usbstorage
     End Sub
 
     Private Sub SecurityIcon_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecurityIcon.MouseEnter, SecurityIcon.MouseUp
-        If Not DotNetBarTabcontrol1.SelectedTab Is TabPage3 Then SecurityIcon.Image = My.Resources.securityh
+        If DotNetBarTabcontrol1.SelectedTab IsNot TabPage3 Then SecurityIcon.Image = My.Resources.securityh
     End Sub
 
     Private Sub SecurityIcon_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SecurityIcon.MouseDown
-        If Not DotNetBarTabcontrol1.SelectedTab Is TabPage3 Then SecurityIcon.Image = My.Resources.securityp
+        If DotNetBarTabcontrol1.SelectedTab IsNot TabPage3 Then SecurityIcon.Image = My.Resources.securityp
     End Sub
 
     Private Sub SecurityIcon_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecurityIcon.MouseLeave
-        If Not DotNetBarTabcontrol1.SelectedTab Is TabPage3 Then SecurityIcon.Image = My.Resources.security
+        If DotNetBarTabcontrol1.SelectedTab IsNot TabPage3 Then SecurityIcon.Image = My.Resources.security
     End Sub
 
     Private Sub AboutIcon_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutIcon.MouseEnter, AboutIcon.MouseUp
