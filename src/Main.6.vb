@@ -152,17 +152,11 @@ Partial Public Class Main
         If checkd = True Then
             If WriteProtectSlider.Tag Is "On" Then
                 USB_disableWriteProtect()
-                WriteProtectSlider.Image = My.Resources.slidersmalloff
-                WriteProtectStatus.Image = My.Resources.atticon
-                WriteProtectSlider.Tag = "Off"
-                WriteProtectStatus.Tag = "Off"
+                ShowSwitch(WriteProtectSlider, WriteProtectStatus, False)
                 StatusBottomColorProgress("USB Write Protection has been successfully disabled.")
             Else
                 USB_enableWriteProtect()
-                WriteProtectSlider.Image = My.Resources.slidersmallon
-                WriteProtectStatus.Image = My.Resources.tickicon
-                WriteProtectSlider.Tag = "On"
-                WriteProtectStatus.Tag = "On"
+                ShowSwitch(WriteProtectSlider, WriteProtectStatus, True)
                 StatusBottomColorSuccess("USB Write Protection has been successfully enabled.")
             End If
         End If
