@@ -13,6 +13,7 @@ Partial Public Class Main
 
 #Region "USB state related declarations"
     Public reloadsinglecheck As Boolean = False
+    Public reloadallcheck As Boolean = False
     Public ejectsinglecheck As Boolean = False
 #End Region
 

@@ -23,13 +23,11 @@ Partial Public Class Main
 
                     'Get the FreeSpace
                     Try
-                        ' CInt throws an OverflowException for drives larger than Integer.MaxValue
-                        ' bytes. The Catch then hides both space labels for that drive.
-                        FullSpaceValue = CInt(drive.TotalSize)
-                        AvailabeSpaceValue = CInt(drive.AvailableFreeSpace)
+                        FullSpaceValue = CLng(drive.TotalSize)
+                        AvailabeSpaceValue = CLng(drive.AvailableFreeSpace)
                         UsedSpaceValue = FullSpaceValue - AvailabeSpaceValue
 
-                        ' Integer "/" yields a Double here. 300 used of 1000 gives 0.3, then 30
+                        ' Long "/" yields a Double here. 300 used of 1000 gives 0.3, then 30
                         ' percent. A zero total gives NaN, and converting it to Decimal throws,
                         ' which takes the Catch path.
                         FunctionSet = UsedSpaceValue / FullSpaceValue
@@ -114,13 +112,15 @@ Partial Public Class Main
         ' in progress and advances after each one.
         totalnumcount = FlowLayoutPanel1.Controls.Count
         numcount = 1
+        reloadallcheck = True
         ReloadAllBackground.WorkerReportsProgress = True
         ReloadAllBackground.RunWorkerAsync()
-        ReloadButton.Image = My.Resources.reloade
-        EjectButton.Image = My.Resources.ejecte
-        ReloadAllButton.Image = My.Resources.reloadalle
-        ReloadButton.Tag = "On"
-        EjectButton.Tag = "On"
+        ' Every button stays off until RunWorkerCompleted, so no second worker starts meanwhile.
+        ReloadButton.Image = My.Resources.reloadd
+        EjectButton.Image = My.Resources.ejectd
+        ReloadAllButton.Image = My.Resources.reloadalld
+        ReloadButton.Tag = "Off"
+        EjectButton.Tag = "Off"
         FlowLayoutPanel1.Tag = "On"
     End Sub
 
@@ -205,10 +205,10 @@ Partial Public Class Main
         End If
 
         Dim TempFolder As String = System.IO.Path.GetTempPath
-        ' Helpers are written to the temp folder only when absent, so an existing file of that
-        ' name is reused as is.
-        If Not System.IO.File.Exists(TempFolder & dll1) Then devcon.devcon.SaveToDisk(dll1, TempFolder & dll1)
-        If Not System.IO.File.Exists(TempFolder & dll2) Then devcon.devcon.SaveToDisk(dll2, TempFolder & dll2)
+        ' Helpers are written to the temp folder afresh each time, so a file of that name that was
+        ' already there is replaced, never run.
+        devcon.devcon.SaveToDisk(dll1, TempFolder & dll1)
+        devcon.devcon.SaveToDisk(dll2, TempFolder & dll2)
 
         ' The second helper is the ejecting one. It runs first with the drive letter, and only a
         ' "success" in its output leads to the re-enable step.
@@ -265,7 +265,7 @@ Partial Public Class Main
     End Sub
 
     Private Sub ReloadSingleBackground_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles ReloadSingleBackground.RunWorkerCompleted
-        If reloadsinglecheck = True Then
+        If e.Error Is Nothing And reloadsinglecheck = True Then
             StatusBottomColorSuccess("Successfully reloaded " + volumename)
         Else
             StatusBottomColorError("ERROR : Failed to reload " + volumename)
@@ -311,6 +311,7 @@ Partial Public Class Main
                                         If (2 ^ i = res.Dbcv_Unitmask) Then
                                             'From Unit mask to Drive letter
                                             Dim volume = Chr(65 + i) & ":\"
+                                            realtimevolumename = ""
                                             For Each drive In My.Computer.FileSystem.Drives
                                                 If drive.Name = volume.ToString() Then
                                                     realtimevolumename = drive.VolumeLabel.ToString()
@@ -343,6 +344,7 @@ Partial Public Class Main
 
                                             'From Unit mask to Drive letter
                                             Dim volume = Chr(65 + i) & ":\"
+                                            realtimevolumename = ""
                                             For Each drive In My.Computer.FileSystem.Drives
                                                 If drive.Name = volume.ToString() Then
                                                     realtimevolumename = drive.VolumeLabel.ToString()
@@ -396,8 +398,8 @@ Partial Public Class Main
         End If
 
         Dim TempFolder As String = System.IO.Path.GetTempPath
-        If Not System.IO.File.Exists(TempFolder & dll1) Then devcon.devcon.SaveToDisk(dll1, TempFolder & dll1)
-        If Not System.IO.File.Exists(TempFolder & dll2) Then devcon.devcon.SaveToDisk(dll2, TempFolder & dll2)
+        devcon.devcon.SaveToDisk(dll1, TempFolder & dll1)
+        devcon.devcon.SaveToDisk(dll2, TempFolder & dll2)
 
         Dim processInfo2 As ProcessStartInfo = New ProcessStartInfo(TempFolder & dll2)
         processInfo2.WindowStyle = ProcessWindowStyle.Minimized
@@ -425,7 +427,7 @@ Partial Public Class Main
     End Sub
 
     Private Sub EjectSingleBackground_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles EjectSingleBackground.RunWorkerCompleted
-        If ejectsinglecheck = True Then
+        If e.Error Is Nothing And ejectsinglecheck = True Then
             StatusBottomColorSuccess("Successfully ejected " + volumename)
         Else
             StatusBottomColorError("ERROR : Failed to eject " + volumename)
@@ -505,20 +507,23 @@ Partial Public Class Main
     Private Sub ReloadAllBackground_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles ReloadAllBackground.DoWork
         ' Each drive goes through the same eject-then-re-enable sequence as ReloadSingle, one at a
         ' time on the worker thread.
-        For Each volume As USBDetect In FlowLayoutPanel1.Controls
-            SelectedVolumeDrive = volume.Name
-            volumename = volume.VolumeLabel.Text
-            ' Progress code 0 marks the start of a drive, 1 a successful reload and 2 a failure.
-            ' The user state carries the drive's label text.
-            ReloadAllBackground.ReportProgress(0, volumename)
+        ' The list and its controls belong to the UI thread: they are copied and read there.
+        For Each volume As USBDetect In Invoke(Function() New ArrayList(FlowLayoutPanel1.Controls))
+            Invoke(Sub()
+                       SelectedVolumeDrive = volume.Name
+                       volumename = volume.VolumeLabel.Text
+                       ' Progress code 0 marks the start of a drive, 1 a successful reload and 2 a failure.
+                       ' The user state carries the drive's label text.
+                       ReloadAllBackground.ReportProgress(0, volumename)
 
-            ReloadButton.Tag = "Off"
-            EjectButton.Tag = "Off"
-            ReloadButton.Image = My.Resources.reloadd
-            EjectButton.Image = My.Resources.ejectd
+                       ReloadButton.Tag = "Off"
+                       EjectButton.Tag = "Off"
+                       ReloadButton.Image = My.Resources.reloadd
+                       EjectButton.Image = My.Resources.ejectd
 
-            ReloadAllButton.Image = My.Resources.reloadalld
-            ReloadAllButton.Tag = "Off"
+                       ReloadAllButton.Image = My.Resources.reloadalld
+                       ReloadAllButton.Tag = "Off"
+                   End Sub)
 
             'Reload the volume, if succeed; set reloadsinglecheck to True, yet false.
 
@@ -533,8 +538,8 @@ Partial Public Class Main
             End If
 
             Dim TempFolder As String = System.IO.Path.GetTempPath
-            If Not System.IO.File.Exists(TempFolder & dll1) Then devcon.devcon.SaveToDisk(dll1, TempFolder & dll1)
-            If Not System.IO.File.Exists(TempFolder & dll2) Then devcon.devcon.SaveToDisk(dll2, TempFolder & dll2)
+            devcon.devcon.SaveToDisk(dll1, TempFolder & dll1)
+            devcon.devcon.SaveToDisk(dll2, TempFolder & dll2)
 
             Dim processInfo2 As ProcessStartInfo = New ProcessStartInfo(TempFolder & dll2)
             processInfo2.WindowStyle = ProcessWindowStyle.Minimized
@@ -577,10 +582,12 @@ Partial Public Class Main
                     ReloadAllBackground.ReportProgress(1, volumename)
                 Else
                     reloadsinglecheck = False
+                    reloadallcheck = False
                     ReloadAllBackground.ReportProgress(2, volumename)
                 End If
             Else
                 reloadsinglecheck = False
+                reloadallcheck = False
                 ReloadAllBackground.ReportProgress(2, volumename)
             End If
             numcount = numcount + 1
@@ -603,7 +610,11 @@ Partial Public Class Main
 
     Private Sub ReloadAllBackground_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles ReloadAllBackground.RunWorkerCompleted
 
-        StatusBottomColorSuccess("Succesfully reloaded all " + totalnumcount.ToString() + " USB drives.")
+        If e.Error Is Nothing And reloadallcheck = True Then
+            StatusBottomColorSuccess("Succesfully reloaded all " + totalnumcount.ToString() + " USB drives.")
+        Else
+            StatusBottomColorError("ERROR : Failed to reload some of the " + totalnumcount.ToString() + " USB drives.")
+        End If
         volumename = ""
         RealTimeTimer.Start()
         ReloadAllBackground.Dispose()

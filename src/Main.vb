@@ -112,13 +112,13 @@ Partial Public Class Main
     Public SelectedVolumeDrive As String
     Public VolumeLabelText As String
     ''' <summary>
-    ''' As Integer these space values cap at 2,147,483,647. Any figure stored here must fit that
-    ''' range.
+    ''' A drive's sizes in bytes. They are Long, as most drives hold more than an Integer's
+    ''' 2,147,483,647 bytes.
     ''' </summary>
-    Public FullSpaceValue As Integer
-    Public AvailabeSpaceValue As Integer
+    Public FullSpaceValue As Long
+    Public AvailabeSpaceValue As Long
     Public FunctionSet As Decimal
-    Public UsedSpaceValue As Integer
+    Public UsedSpaceValue As Long
     Public volumename As String
     Public numcount As Integer
     Public totalnumcount As Integer

@@ -17,10 +17,6 @@ Public NotInheritable Class Fixture
         ' Mono keeps HKLM under MONO_REGISTRY_PATH; it is read at the first registry access.
         IO.Directory.CreateDirectory(Folder)
         Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", Folder)
-        ' Main writes its device helpers to the temp folder only when absent: drop an earlier build's.
-        For Each helper As String In {"devin.dll", "devout.dll", "devin64.dll", "devout64.dll"}
-            IO.File.Delete(IO.Path.Combine(IO.Path.GetTempPath(), helper))
-        Next
     End Sub
 
     Private Sub New()
