@@ -140,10 +140,9 @@ Partial Public Class AskPassword
         End If
     End Sub
     ''' <summary>
-    ''' FileMode.Create replaces any existing file at strPwdFilePath. Failures are swallowed, so the
-    ''' caller gets no signal.
+    ''' FileMode.Create replaces any existing file at strPwdFilePath. A failure returns False.
     ''' </summary>
-    Protected Sub StorePassword(ByVal newPwdEncrypted As String)
+    Protected Function StorePassword(ByVal newPwdEncrypted As String) As Boolean
         Try
             Dim tw As New System.IO.StreamWriter( _
                     New System.IO.FileStream(strPwdFilePath, IO.FileMode.Create, IO.FileAccess.Write))
@@ -151,8 +150,10 @@ Partial Public Class AskPassword
             tw.Close()
         Catch ex As Exception
             ' no exception handling, may break INNO instalation
+            Return False
         End Try
-    End Sub
+        Return True
+    End Function
     ''' <summary>
     ''' Clicks are ignored until the typed password matches.
     ''' </summary>

@@ -461,6 +461,7 @@ Partial Public Class Main
                 newpic.Image = My.Resources.textboxborder
             End If
         End If
+        confirmtextbox.Tag = If(confirmtextbox.Text = newtextbox.Text, "On", "Off")
         ValidateButton()
     End Sub
 
@@ -525,15 +526,16 @@ Partial Public Class Main
         ValidateButton()
     End Sub
 
-    Private Sub StorePassword(ByVal newPwdEncrypted As String)
+    Private Function StorePassword(ByVal newPwdEncrypted As String) As Boolean
         Try
             Dim objWriter As New System.IO.StreamWriter(New System.IO.FileStream(strPwdFilePath, System.IO.FileMode.Create, System.IO.FileAccess.Write))
             objWriter.Write(newPwdEncrypted)
             objWriter.Close()
         Catch ex As Exception
-
+            Return False
         End Try
-    End Sub
+        Return True
+    End Function
 
     Private Sub changepassbutton_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles changepassbutton.MouseLeave
         If changepassbutton.Tag Is "On" Then
@@ -563,10 +565,12 @@ Partial Public Class Main
         If changepassbutton.Tag = "On" Then
 
             Dim newPwdEncrypted As String = MD5Hash(newtextbox.Text)
-            StorePassword(newPwdEncrypted)
-
-            isPwdEnabled = True
-            StatusBottomColorSuccess("Password succesfully changed.")
+            If StorePassword(newPwdEncrypted) Then
+                isPwdEnabled = True
+                StatusBottomColorSuccess("Password succesfully changed.")
+            Else
+                StatusBottomColorError("ERROR : Failed to save the password.")
+            End If
             CheckPasswordStatus()
 
             confirmtextbox.Tag = "Off"

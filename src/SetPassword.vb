@@ -99,6 +99,7 @@ Partial Public Class SetPassword
             newpasswordtextbox.Tag = "On"
             ErrorLength.Visible = False
         End If
+        confirmpasswordtextbox.Tag = If(confirmpasswordtextbox.Text = newpasswordtextbox.Text, "On", "Off")
         ValidateButton()
     End Sub
 
@@ -154,7 +155,7 @@ Partial Public Class SetPassword
         End If
     End Sub
 
-    Private Sub StorePassword(ByVal newPwdEncrypted As String)
+    Private Function StorePassword(ByVal newPwdEncrypted As String) As Boolean
         'Store the new password
         Try
             Dim sw As New IO.StreamWriter(New IO.FileStream(Program.strPwdFilePath, IO.FileMode.Create, IO.FileAccess.Write))
@@ -162,17 +163,22 @@ Partial Public Class SetPassword
             sw.Write(newPwdEncrypted)
             sw.Close()
         Catch ex As Exception
+            Return False
         End Try
-    End Sub
+        Return True
+    End Function
 
     Private Sub setpassswordbutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles setpassswordbutton.Click
         If setpassswordbutton.Tag = "On" Then
             Dim setpassword As String = MD5Hash(newpasswordtextbox.Text)
 
             'Save password to password text file and enable password protection upon launch
-            StorePassword(setpassword)
-            isPwdEnabled = True
-            Main.StatusBottomColorSuccess("Password Protection successfully enabled.")
+            If StorePassword(setpassword) Then
+                isPwdEnabled = True
+                Main.StatusBottomColorSuccess("Password Protection successfully enabled.")
+            Else
+                Main.StatusBottomColorError("ERROR : Failed to save the password.")
+            End If
             Main.CheckPasswordStatus()
             TimerOut.Enabled = True
             Lightbox.tmr_out.Enabled = True

@@ -39,6 +39,10 @@ Public Class PasswordTests
                         form.currentextbox.Text = "secret1"
                         form.newtextbox.Text = "secret22"
                         form.confirmtextbox.Text = "secret22"
+                        ' A new password edited after its confirmation no longer matches it
+                        form.newtextbox.Text = "secret23"
+                        Assert.Same("Off", form.changepassbutton.Tag)
+                        form.newtextbox.Text = "secret22"
                         Fixture.Click(form.changepassbutton)
                         Assert.True(CommonMethods.ConfirmPwd("secret22"))
                         Assert.Equal("Password succesfully changed.", form.StatusLabel.Text)
@@ -52,6 +56,15 @@ Public Class PasswordTests
                         Assert.True(CommonMethods.ConfirmPwd("df3d2ec8d4d5c5ecb29256a9d0274af4"))
                         Assert.Equal("Password Protection successfully disabled.", form.StatusLabel.Text)
                         Assert.False(form.currentextbox.Visible)
+
+                        ' A password file that can't be written is reported, not taken for success
+                        Fixture.Click(form.PasswordSlider)
+                        setDialog = Fixture.Dialog(Of SetPassword)()
+                        Program.strPwdFilePath = IO.Path.Combine(Fixture.Folder, "missing", "pwd.dat")
+                        setDialog.newpasswordtextbox.Text = "secret1"
+                        setDialog.confirmpasswordtextbox.Text = "secret1"
+                        Fixture.Click(setDialog.setpassswordbutton)
+                        Assert.Equal("ERROR : Failed to save the password.", form.StatusLabel.Text)
                     End Sub)
     End Sub
 
