@@ -9,6 +9,8 @@ Imports System.Runtime.InteropServices
 Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
+#Region " Windows Form Designer generated code "
+
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
@@ -108,6 +110,8 @@ Partial Public Class Main
     Friend WithEvents RefreshBackground As System.ComponentModel.BackgroundWorker
     Friend WithEvents UpdateBox As System.Windows.Forms.PictureBox
     Friend WithEvents UpdateBackground As System.ComponentModel.BackgroundWorker
+
+#End Region
 
     Public SelectedVolumeDrive As String
     Public VolumeLabelText As String

@@ -137,31 +137,4 @@ Partial Public Class Main
     End Sub
 #End Region
 
-#Region "Sliders"
-    Private Sub WriteProtectSlider_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WriteProtectSlider.Click
-        'See if password protected
-        If isPwdEnabled = True Then
-            Lightbox.Show()
-            Dim passwordPrompt As New AskPassword
-            passwordPrompt.ShowDialog()
-            If Not passwordPrompt.DialogResult = Windows.Forms.DialogResult.OK Then
-                Return
-            End If
-        End If
-
-        If checkd = True Then
-            If WriteProtectSlider.Tag Is "On" Then
-                USB_disableWriteProtect()
-                ShowSwitch(WriteProtectSlider, WriteProtectStatus, False)
-                StatusBottomColorProgress("USB Write Protection has been successfully disabled.")
-            Else
-                USB_enableWriteProtect()
-                ShowSwitch(WriteProtectSlider, WriteProtectStatus, True)
-                StatusBottomColorSuccess("USB Write Protection has been successfully enabled.")
-            End If
-        End If
-        OneClick_getStatus()
-    End Sub
-#End Region
-
 End Class
