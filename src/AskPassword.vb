@@ -65,7 +65,7 @@ Partial Public Class AskPassword
         End If
     End Sub
 
-    Private Sub BannerTopPanel_MouseUp(sender As Object, e As MouseEventArgs) Handles TopPanel.MouseUp
+    Private Sub TopPanel_MouseUp(sender As Object, e As MouseEventArgs) Handles TopPanel.MouseUp
         allowCoolMove = False
         Me.Cursor = Cursors.Default
     End Sub
@@ -87,7 +87,7 @@ Partial Public Class AskPassword
         ClosePassword.Image = My.Resources.closeh
     End Sub
 
-    Private Sub Closeproceed_Click(sender As Object, e As EventArgs) Handles ClosePassword.Click
+    Private Sub ClosePassword_Click(sender As Object, e As EventArgs) Handles ClosePassword.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Lightbox.tmr_out.Enabled = True
         TimerOut.Enabled = True
@@ -117,24 +117,24 @@ Partial Public Class AskPassword
     ''' The hover images change only when Tag is "On", so a disabled button keeps its proceedd
     ''' image.
     ''' </summary>
-    Private Sub dispassswordbutton_MouseLeave(sender As Object, e As EventArgs) Handles passswordbutton.MouseLeave
+    Private Sub passswordbutton_MouseLeave(sender As Object, e As EventArgs) Handles passswordbutton.MouseLeave
         If passswordbutton.Tag Is "On" Then
             passswordbutton.Image = My.Resources.proceede
         End If
     End Sub
 
-    Private Sub dispassswordbutton_MouseEnter(sender As Object, e As EventArgs) Handles passswordbutton.MouseEnter
+    Private Sub passswordbutton_MouseEnter(sender As Object, e As EventArgs) Handles passswordbutton.MouseEnter
         If passswordbutton.Tag Is "On" Then
             passswordbutton.Image = My.Resources.proceedh
         End If
     End Sub
 
-    Private Sub dispassswordbutton_MouseDown(sender As Object, e As MouseEventArgs) Handles passswordbutton.MouseDown
+    Private Sub passswordbutton_MouseDown(sender As Object, e As MouseEventArgs) Handles passswordbutton.MouseDown
         If passswordbutton.Tag Is "On" Then
             passswordbutton.Image = My.Resources.proceedp
         End If
     End Sub
-    Private Sub dispassswordbutton_MouseUp(sender As Object, e As MouseEventArgs) Handles passswordbutton.MouseUp
+    Private Sub passswordbutton_MouseUp(sender As Object, e As MouseEventArgs) Handles passswordbutton.MouseUp
         If passswordbutton.Tag Is "On" Then
             passswordbutton.Image = My.Resources.proceedh
         End If
@@ -157,7 +157,7 @@ Partial Public Class AskPassword
     ''' <summary>
     ''' Clicks are ignored until the typed password matches.
     ''' </summary>
-    Private Sub dispassswordbutton_Click(sender As Object, e As EventArgs) Handles passswordbutton.Click
+    Private Sub passswordbutton_Click(sender As Object, e As EventArgs) Handles passswordbutton.Click
         If passswordbutton.Tag = "On" Then
             Me.DialogResult = Windows.Forms.DialogResult.OK
             TimerOut.Enabled = True
@@ -169,7 +169,7 @@ Partial Public Class AskPassword
 #End Region
 
 #Region "Unused Stuff"
-    Private Sub dispasspic_Click(sender As Object, e As EventArgs) Handles passpic.Click
+    Private Sub passpic_Click(sender As Object, e As EventArgs) Handles passpic.Click
 
     End Sub
 

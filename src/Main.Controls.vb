@@ -579,7 +579,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub schangepassbutton_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles changepassbutton.MouseUp
+    Private Sub changepassbutton_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles changepassbutton.MouseUp
         If changepassbutton.Tag Is "On" Then
             changepassbutton.Image = My.Resources.changepasswordh
         End If

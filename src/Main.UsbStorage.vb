@@ -30,9 +30,9 @@ Partial Public Class Main
                         ' Long "/" yields a Double here. 300 used of 1000 gives 0.3, then 30
                         ' percent. A zero total gives NaN, and converting it to Decimal throws,
                         ' which takes the Catch path.
-                        FunctionSet = UsedSpaceValue / FullSpaceValue
-                        FunctionSet = CDec(FunctionSet * 100)
-                        DevicePanel.LabelLength = Convert.ToInt32(FunctionSet)
+                        UsedSpacePercent = UsedSpaceValue / FullSpaceValue
+                        UsedSpacePercent = CDec(UsedSpacePercent * 100)
+                        DevicePanel.LabelLength = Convert.ToInt32(UsedSpacePercent)
 
                     Catch ex As Exception
                         DevicePanel.FullSpace.Visible = False

@@ -121,7 +121,7 @@ Partial Public Class Main
     ''' </summary>
     Public FullSpaceValue As Long
     Public AvailabeSpaceValue As Long
-    Public FunctionSet As Decimal
+    Public UsedSpacePercent As Decimal
     Public UsedSpaceValue As Long
     Public volumename As String
     Public numcount As Integer

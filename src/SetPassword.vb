@@ -77,7 +77,7 @@ Partial Public Class SetPassword
 
     End Sub
 
-    Private Sub BannerTopPanel_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles TopPanel.MouseUp
+    Private Sub TopPanel_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles TopPanel.MouseUp
         allowCoolMove = False
         Me.Cursor = Cursors.Default
     End Sub
