@@ -4,7 +4,7 @@ Public Class Lightbox
 
         StartPosition = FormStartPosition.Manual
         ' Centres over Main; e.g. Main 1000 wide, this 800 wide gives X = Main.X + 100.
-        Location = New Point((((Main.Location.X + ((Main.Width - Me.Width) / 2)))), ((Main.Location.Y + ((Main.Height - Me.Height) / 2))))
+        Location = New Point(Main.Location.X + (Main.Width - Me.Width) / 2, Main.Location.Y + (Main.Height - Me.Height) / 2)
         ' Overrides the designer's 0.3 so tmr_in fades in from transparent, 0.05 per tick.
         Opacity = 0.0
         tmr_in.Enabled = True

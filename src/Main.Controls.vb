@@ -628,27 +628,23 @@ Partial Public Class Main
 
 #Region "Status Update"
     Public Sub StatusBottomColorSuccess(ByVal label As String)
-        Dim CurrentColor As String = ColorTranslator.ToHtml(StatusBottom.BackColor)
         StatusLabel.Text = label
-        Visual.FadeColor(StatusBottom, "BackColor", ColorTranslator.FromHtml(CurrentColor), ColorTranslator.FromHtml("#9fd148"), 10, 20)
+        Visual.FadeColor(StatusBottom, "BackColor", StatusBottom.BackColor, ColorTranslator.FromHtml("#9fd148"), 10, 20)
     End Sub
 
     Public Sub StatusBottomColorProgress(ByVal label As String)
-        Dim CurrentColor As String = ColorTranslator.ToHtml(StatusBottom.BackColor)
         StatusLabel.Text = label
-        Visual.FadeColor(StatusBottom, "BackColor", ColorTranslator.FromHtml(CurrentColor), ColorTranslator.FromHtml("#f99645"), 10, 20)
+        Visual.FadeColor(StatusBottom, "BackColor", StatusBottom.BackColor, ColorTranslator.FromHtml("#f99645"), 10, 20)
     End Sub
 
     Public Sub StatusBottomColorError(ByVal label As String)
-        Dim CurrentColor As String = ColorTranslator.ToHtml(StatusBottom.BackColor)
         StatusLabel.Text = label
-        Visual.FadeColor(StatusBottom, "BackColor", ColorTranslator.FromHtml(CurrentColor), ColorTranslator.FromHtml("#eb6553"), 10, 20)
+        Visual.FadeColor(StatusBottom, "BackColor", StatusBottom.BackColor, ColorTranslator.FromHtml("#eb6553"), 10, 20)
     End Sub
 
     Public Sub StatusBottomColorBack(ByVal label As String)
-        Dim CurrentColor As String = ColorTranslator.ToHtml(StatusBottom.BackColor)
         StatusLabel.Text = label
-        Visual.FadeColor(StatusBottom, "BackColor", ColorTranslator.FromHtml(CurrentColor), ColorTranslator.FromHtml("#61c0ed"), 10, 20)
+        Visual.FadeColor(StatusBottom, "BackColor", StatusBottom.BackColor, ColorTranslator.FromHtml("#61c0ed"), 10, 20)
     End Sub
 #End Region
 

@@ -13,9 +13,7 @@ Partial Public Class Main
         For Each drive In My.Computer.FileSystem.Drives
             ' Drive names come as "E:\". The trailing backslash is trimmed so the panel name and
             ' the label use "E:", the form later passed to the helpers.
-            Dim root As String = drive.Name.ToString().TrimEnd(New Char() {"\"c})
-            Dim GetDriveName As String = drive.Name.ToString().TrimEnd(New Char() {"\"c})
-            Dim GetDriveLetter As String = drive.Name.ToString()
+            Dim DriveName As String = drive.Name.TrimEnd(New Char() {"\"c})
             If drive.IsReady = True Then
                 ' Drives that are not ready, and optical or network drives, are skipped entirely.
                 If drive.DriveType = DriveType.Removable Or drive.DriveType = DriveType.Fixed Then
@@ -31,7 +29,7 @@ Partial Public Class Main
                         ' percent. A zero total gives NaN, and converting it to Decimal throws,
                         ' which takes the Catch path.
                         UsedSpacePercent = UsedSpaceValue / FullSpaceValue
-                        UsedSpacePercent = CDec(UsedSpacePercent * 100)
+                        UsedSpacePercent = UsedSpacePercent * 100
                         DevicePanel.LabelLength = Convert.ToInt32(UsedSpacePercent)
 
                     Catch ex As Exception
@@ -48,18 +46,18 @@ Partial Public Class Main
                     ' A blank label on C: is shown as OS. Any other blank label, fixed or
                     ' removable, is shown as Removable Disk.
                     If drive.VolumeLabel = "" And drive.Name = "C:\" Then
-                        DevicePanel.VolumeLabelText = "(" & root & ") OS"
+                        DevicePanel.VolumeLabelText = "(" & DriveName & ") OS"
                     Else
                         If drive.VolumeLabel = "" Then
-                            DevicePanel.VolumeLabelText = "(" & root & ")Removable Disk"
+                            DevicePanel.VolumeLabelText = "(" & DriveName & ")Removable Disk"
                         Else
-                            DevicePanel.VolumeLabelText = "(" & root & ") " & drive.VolumeLabel.ToString
+                            DevicePanel.VolumeLabelText = "(" & DriveName & ") " & drive.VolumeLabel
                         End If
                     End If
 
                     ' The panel name is the selection key that ReloadSingle and EjectSingle
                     ' compare with SelectedVolumeDrive.
-                    DevicePanel.Name = GetDriveName
+                    DevicePanel.Name = DriveName
                     FlowLayoutPanel1.Controls.Add(DevicePanel)
                 End If
             End If
@@ -213,8 +211,6 @@ Partial Public Class Main
         ' The second helper is the ejecting one. It runs first with the drive letter, and only a
         ' "success" in its output leads to the re-enable step.
         Dim processInfo2 As ProcessStartInfo = New ProcessStartInfo(TempFolder & dll2)
-        processInfo2.WindowStyle = ProcessWindowStyle.Minimized
-        ' Only the last WindowStyle assignment takes effect.
         processInfo2.WindowStyle = ProcessWindowStyle.Hidden
         processInfo2.CreateNoWindow = True
         processInfo2.RedirectStandardOutput = True
@@ -237,7 +233,6 @@ Partial Public Class Main
             Dim serial As String = UsbDriveHelper.GetSerialNumberFromDriveLetter(SelectedVolumeDrive)
 
             Dim processInfo As ProcessStartInfo = New ProcessStartInfo(TempFolder & dll1)
-            processInfo.WindowStyle = ProcessWindowStyle.Minimized
             processInfo.WindowStyle = ProcessWindowStyle.Hidden
             processInfo.CreateNoWindow = True
             processInfo.RedirectStandardOutput = True
@@ -295,9 +290,8 @@ Partial Public Class Main
                             ' volume, is handled, so other device arrivals fall through to the
                             ' base handler.
                             Dim lhdr As Integer = Marshal.ReadInt32(M.LParam, 4)
-                            If lhdr = 2 Then
-                                Dim res As DEV_BROADCAST_VOLUME = New DEV_BROADCAST_VOLUME()
-                                res = CType(Marshal.PtrToStructure(M.LParam, GetType(DEV_BROADCAST_VOLUME)), DEV_BROADCAST_VOLUME)
+                            If lhdr = DBT_DEVTYP_VOLUME Then
+                                Dim res As DEV_BROADCAST_VOLUME = CType(Marshal.PtrToStructure(M.LParam, GetType(DEV_BROADCAST_VOLUME)), DEV_BROADCAST_VOLUME)
                                 ' A flag of zero skips media-change and network-volume broadcasts,
                                 ' so only physical drive arrivals refresh the list.
                                 If res.Dbcv_Flags = 0 Then
@@ -313,14 +307,14 @@ Partial Public Class Main
                                             Dim volume = Chr(65 + i) & ":\"
                                             realtimevolumename = ""
                                             For Each drive In My.Computer.FileSystem.Drives
-                                                If drive.Name = volume.ToString() Then
-                                                    realtimevolumename = drive.VolumeLabel.ToString()
+                                                If drive.Name = volume Then
+                                                    realtimevolumename = drive.VolumeLabel
                                                 End If
                                             Next
                                             If realtimevolumename = "" Then
                                                 realtimevolumename = "Removable Disk"
                                             End If
-                                            StatusBottomColorProgress("A new USB, (" + volume.ToString().TrimEnd(New Char() {"\"c}) + ") " & realtimevolumename + " has been inserted.")
+                                            StatusBottomColorProgress("A new USB, (" + volume.TrimEnd(New Char() {"\"c}) + ") " & realtimevolumename + " has been inserted.")
                                             RefreshFlowPanel()
                                             Exit While
                                         End If
@@ -330,9 +324,8 @@ Partial Public Class Main
                             End If
                         Case DBT_DEVICEREMOVECOMPLETE
                             Dim lhdr As Integer = Marshal.ReadInt32(M.LParam, 4)
-                            If lhdr = 2 Then
-                                Dim res As DEV_BROADCAST_VOLUME = New DEV_BROADCAST_VOLUME()
-                                res = CType(Marshal.PtrToStructure(M.LParam, GetType(DEV_BROADCAST_VOLUME)), DEV_BROADCAST_VOLUME)
+                            If lhdr = DBT_DEVTYP_VOLUME Then
+                                Dim res As DEV_BROADCAST_VOLUME = CType(Marshal.PtrToStructure(M.LParam, GetType(DEV_BROADCAST_VOLUME)), DEV_BROADCAST_VOLUME)
                                 If res.Dbcv_Flags = 0 Then
                                     'File removed
                                     Dim i As Integer = 0
@@ -346,14 +339,14 @@ Partial Public Class Main
                                             Dim volume = Chr(65 + i) & ":\"
                                             realtimevolumename = ""
                                             For Each drive In My.Computer.FileSystem.Drives
-                                                If drive.Name = volume.ToString() Then
-                                                    realtimevolumename = drive.VolumeLabel.ToString()
+                                                If drive.Name = volume Then
+                                                    realtimevolumename = drive.VolumeLabel
                                                 End If
                                             Next
                                             If realtimevolumename = "" Then
                                                 realtimevolumename = "Removable Disk"
                                             End If
-                                            StatusBottomColorProgress("The USB, (" + volume.ToString().TrimEnd(New Char() {"\"c}) + ") " + realtimevolumename + " has been removed.")
+                                            StatusBottomColorProgress("The USB, (" + volume.TrimEnd(New Char() {"\"c}) + ") " + realtimevolumename + " has been removed.")
                                             RefreshFlowPanel()
                                             Exit While
                                         End If
@@ -402,7 +395,6 @@ Partial Public Class Main
         devcon.devcon.SaveToDisk(dll2, TempFolder & dll2)
 
         Dim processInfo2 As ProcessStartInfo = New ProcessStartInfo(TempFolder & dll2)
-        processInfo2.WindowStyle = ProcessWindowStyle.Minimized
         processInfo2.WindowStyle = ProcessWindowStyle.Hidden
         processInfo2.CreateNoWindow = True
         processInfo2.RedirectStandardOutput = True
@@ -542,7 +534,6 @@ Partial Public Class Main
             devcon.devcon.SaveToDisk(dll2, TempFolder & dll2)
 
             Dim processInfo2 As ProcessStartInfo = New ProcessStartInfo(TempFolder & dll2)
-            processInfo2.WindowStyle = ProcessWindowStyle.Minimized
             processInfo2.WindowStyle = ProcessWindowStyle.Hidden
             processInfo2.CreateNoWindow = True
             processInfo2.RedirectStandardOutput = True
@@ -562,7 +553,6 @@ Partial Public Class Main
                 Dim serial As String = UsbDriveHelper.GetSerialNumberFromDriveLetter(SelectedVolumeDrive)
 
                 Dim processInfo As ProcessStartInfo = New ProcessStartInfo(TempFolder & dll1)
-                processInfo.WindowStyle = ProcessWindowStyle.Minimized
                 processInfo.WindowStyle = ProcessWindowStyle.Hidden
                 processInfo.CreateNoWindow = True
                 processInfo.RedirectStandardOutput = True
