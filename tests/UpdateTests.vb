@@ -15,12 +15,20 @@ Public Class UpdateTests
         If answer IsNot Nothing Then
             server.Prefixes.Add("http://127.0.0.1:" & port & "/")
             server.Start()
-            server.BeginGetContext(Sub(result)
-                                       Dim context As Net.HttpListenerContext = server.EndGetContext(result)
-                                       Dim body As Byte() = Text.Encoding.UTF8.GetBytes(answer)
-                                       context.Response.OutputStream.Write(body, 0, body.Length)
-                                       context.Response.Close()
-                                   End Sub, Nothing)
+            ' Every request is answered until the server is closed: a form of an earlier test may
+            ' still ask too, since its update check can start after that test has ended.
+            Dim answerEach As AsyncCallback = Nothing
+            answerEach = Sub(result)
+                             Try
+                                 Dim context As Net.HttpListenerContext = server.EndGetContext(result)
+                                 server.BeginGetContext(answerEach, Nothing)
+                                 Dim body As Byte() = Text.Encoding.UTF8.GetBytes(answer)
+                                 context.Response.OutputStream.Write(body, 0, body.Length)
+                                 context.Response.Close()
+                             Catch ex As Exception When Not server.IsListening
+                             End Try
+                         End Sub
+            server.BeginGetContext(answerEach, Nothing)
         End If
         Try
             Dim form As Main = Fixture.StartMain()
